@@ -290,7 +290,7 @@ Public Class NumberInputbox
             Select Case Me.m_ExtendedCheck
                 ' The text is converted with CDbl. "0" and "0.0" fail, and text that CDbl cannot
                 ' convert fails too.
-                Case intExtendedCheck.NotZero
+                Case intExtendedCheck.NoZero
                     Try
                         If CDbl(Me.Text) = 0 Then
                             bRes = False

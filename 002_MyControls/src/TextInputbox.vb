@@ -360,17 +360,17 @@ Public Class TextInputbox
         ' EmptyIsOkay and None fall through this Select with no further test.
         If bCheckOk Then
             Select Case Me.m_ExtendedCheck
-                Case Globals.ExtendedCheck.FileExists
+                Case Globals.ExtendedCheck.CheckInputFile
                     ' Text that is blank after trimming fails, as does any path that File.Exists
                     ' does not report as an existing file.
                     If Not System.IO.File.Exists(Me.Text) Or Trim(Me.Text) = "" Then bCheckOk = False
-                Case Globals.ExtendedCheck.DirectoryParentExists
+                Case Globals.ExtendedCheck.CheckOutputFile
                     ' Only the folder that would contain the path must exist. The path itself may
                     ' be new, for example a file name still to be created.
                     If Not System.IO.Directory.Exists(My.Computer.FileSystem.GetParentPath(Me.Text)) Then bCheckOk = False
-                Case Globals.ExtendedCheck.DirectoryExists
+                Case Globals.ExtendedCheck.CheckDirectory
                     If Not System.IO.Directory.Exists(Me.Text) Then bCheckOk = False
-                Case Globals.ExtendedCheck.NotZero
+                Case Globals.ExtendedCheck.NoZero
                     Try
                         ' CDbl parses with the current culture. "0", "0.00" and text that cannot
                         ' be converted, including an empty box, all fail.
