@@ -612,7 +612,8 @@ Partial Public Class ColorGrid
                 MsgBox("The Selected Color is Currently in Use and Cannot be Deleted.", MsgBoxStyle.OkOnly, "Cannot Delete Color")
             ElseIf MsgBox("Are you sure that you want to delete the seleted color?", MsgBoxStyle.YesNo, "Delete Color") = MsgBoxResult.Yes Then
                 ' The entry is removed from all three lists before SetCurrent runs, because
-                ' SetCurrent reads them by index.
+                ' SetCurrent reads them by index. Its ID is freed for reuse.
+                usedColors(innerID(m_CurrentColorIndex)) = 0
                 innerCol.RemoveAt(m_CurrentColorIndex)
                 pColors.Controls.Remove(innerBtn(m_CurrentColorIndex))
                 innerBtn.RemoveAt(m_CurrentColorIndex)

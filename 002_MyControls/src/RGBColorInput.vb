@@ -272,12 +272,11 @@ Public Partial Class RGBColorInput
      Public ReadOnly Property toColorRGBDbl() As ColorRGBDbl
         Get
             Dim tCol As ColorRGBDbl
-            ' Divides 255 by the channel and rounds to six places: 51 gives 5.0, 128 gives
-            ' 1.992188, 255 gives 1.0, and 0 gives positive infinity, since Double division by
-            ' zero does not throw.
-            tCol.R = Math.Round(255 / Convert.ToDouble(NumericUpDown1.Value), 6)
-            tCol.G = Math.Round(255 / Convert.ToDouble(NumericUpDown2.Value), 6)
-            tCol.B = Math.Round(255 / Convert.ToDouble(NumericUpDown3.Value), 6)
+            ' Divides the channel by 255 and rounds to six places: 51 gives 0.2, 128 gives
+            ' 0.501961, 255 gives 1.0 and 0 gives 0.0.
+            tCol.R = Math.Round(Convert.ToDouble(NumericUpDown1.Value) / 255, 6)
+            tCol.G = Math.Round(Convert.ToDouble(NumericUpDown2.Value) / 255, 6)
+            tCol.B = Math.Round(Convert.ToDouble(NumericUpDown3.Value) / 255, 6)
             Return tCol
         End Get
     End Property

@@ -199,10 +199,10 @@ Partial Public Class ThreeValWithAuto
             Return m_LabelFont
         End Get
         Set(ByVal Value As Font)
-            ' Only XLabel takes the new font; YLabel and ZLabel keep whatever font they already
-            ' had.
             m_LabelFont = Value
             XLabel.Font = Value
+            YLabel.Font = Value
+            ZLabel.Font = Value
         End Set
     End Property
 
@@ -467,9 +467,8 @@ Partial Public Class ThreeValWithAuto
             End If
         End Get
         Set(ByVal Value As Double)
-            ' Depends on ShowProp, not on Prop. With the toggle shown but not active, this still
-            ' overwrites X.
-            If m_ShowProp = True Then
+            ' Like the getter, depends on Prop: only in proportional mode does it write X.
+            If m_Prop = True Then
                 TextBox1.Text = Value
             Else
                 m_DefaultValue = Value

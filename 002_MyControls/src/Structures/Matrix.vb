@@ -85,17 +85,16 @@ Namespace Structures
 
         ''' <summary>
         ''' Accepts exactly four comma-separated groups and otherwise leaves the matrix untouched.
-        ''' Each group needs at least four space-separated numbers. Values pass through CSng, so
-        ''' they are held to single precision. A bad number or a missing token throws after earlier
-        ''' rows may already have been replaced.
+        ''' Each group needs at least four space-separated numbers, read as Double. A bad number or
+        ''' a missing token throws after earlier rows may already have been replaced.
         ''' </summary>
         Public Sub FromString(ByVal str As String)
             Dim arr As String() = Split(str, ",")
             If arr.Length = 4 Then
-                Me.m_a = New Vectrix(CSng(Split(arr(0), " ")(0)), CSng(Split(arr(0), " ")(1)), CSng(Split(arr(0), " ")(2)), CSng(Split(arr(0), " ")(3)))
-                Me.m_b = New Vectrix(CSng(Split(arr(1), " ")(0)), CSng(Split(arr(1), " ")(1)), CSng(Split(arr(1), " ")(2)), CSng(Split(arr(1), " ")(3)))
-                Me.m_c = New Vectrix(CSng(Split(arr(2), " ")(0)), CSng(Split(arr(2), " ")(1)), CSng(Split(arr(2), " ")(2)), CSng(Split(arr(2), " ")(3)))
-                Me.m_d = New Vectrix(CSng(Split(arr(3), " ")(0)), CSng(Split(arr(3), " ")(1)), CSng(Split(arr(3), " ")(2)), CSng(Split(arr(3), " ")(3)))
+                Me.m_a = New Vectrix(CDbl(Split(arr(0), " ")(0)), CDbl(Split(arr(0), " ")(1)), CDbl(Split(arr(0), " ")(2)), CDbl(Split(arr(0), " ")(3)))
+                Me.m_b = New Vectrix(CDbl(Split(arr(1), " ")(0)), CDbl(Split(arr(1), " ")(1)), CDbl(Split(arr(1), " ")(2)), CDbl(Split(arr(1), " ")(3)))
+                Me.m_c = New Vectrix(CDbl(Split(arr(2), " ")(0)), CDbl(Split(arr(2), " ")(1)), CDbl(Split(arr(2), " ")(2)), CDbl(Split(arr(2), " ")(3)))
+                Me.m_d = New Vectrix(CDbl(Split(arr(3), " ")(0)), CDbl(Split(arr(3), " ")(1)), CDbl(Split(arr(3), " ")(2)), CDbl(Split(arr(3), " ")(3)))
             End If
         End Sub
     End Class
