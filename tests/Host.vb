@@ -17,6 +17,13 @@ Friend Module Host
     End Function
 
     ''' <summary>
+    ''' Types text into a NumericUpDown's edit box, as a user does.
+    ''' </summary>
+    Friend Sub Type(ByVal box As NumericUpDown, ByVal text As String)
+        box.Controls.OfType(Of TextBox)().First().Text = text
+    End Sub
+
+    ''' <summary>
     ''' When the next modal window opens, runs choose (if any) and presses its button captioned
     ''' caption.
     ''' </summary>

@@ -114,7 +114,7 @@ Partial Public Class ColorSchema
     ''' </summary>
     Private Sub Schema_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Schema1.CheckedChanged, Schema2.CheckedChanged, Schema3.CheckedChanged, Schema4.CheckedChanged
 
-        If CInt(prpSchema.Tag) <> CInt(sender.tag) Then
+        If IsNumeric(sender.tag) AndAlso CInt(prpSchema.Tag) <> CInt(sender.tag) Then
 
             prpSchema.Tag = CInt(sender.tag)
             Dim o As Type

@@ -340,7 +340,6 @@ Public Class RotationAnglesInputControl
                 sender.value = m_Minimum
             Else
                 Dim Count As Integer
-                bError = False
                 For Count = 1 To Len(CStr(sInput))
                     ' Any character outside '0'..'9' marks the field bad, so a minus sign, a
                     ' decimal separator or a space is an error rather than being clamped.

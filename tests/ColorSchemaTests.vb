@@ -1,0 +1,33 @@
+Imports MyControls
+
+Public Class ColorSchemaTests
+
+    <Fact>
+    Public Sub ClickingASchemaReportsItOnce()
+        Dim c As ColorSchema = Shown(New ColorSchema)
+        Assert.Equal(1, c.Schema)
+        Dim events As New List(Of Integer)
+        AddHandler c.CheckedChanged, Sub(s, n) events.Add(n)
+        Part(Of RadioButton)(c, "Schema3").PerformClick()
+        Assert.Equal({3}, events)
+        Assert.Equal(3, c.Schema)
+        c.Schema = 2
+        Assert.True(Part(Of RadioButton)(c, "Schema2").Checked)
+    End Sub
+
+    <Fact>
+    Public Sub SmallShowsItsNumberOfSchemasAndReportsTheChosenOne()
+        Dim c As ColorSchemaSmall = Shown(New ColorSchemaSmall With {.NumberOfSchemas = 5})
+        Assert.Equal(5 * 26 - 2, c.Width)
+        c.NumberOfSchemas = 9
+        Assert.Equal(5 * 26 - 2, c.Width)
+        Dim events As New List(Of Integer)
+        AddHandler c.CheckedChanged, Sub(s, n) events.Add(n)
+        Part(Of RadioButton)(c, "Schema4").PerformClick()
+        Assert.Equal({4}, events)
+        c.Schema = 2
+        Assert.True(Part(Of RadioButton)(c, "Schema2").Checked)
+        Assert.Equal(2, events.Last())
+        Assert.Equal(2, c.Schema)
+    End Sub
+End Class
