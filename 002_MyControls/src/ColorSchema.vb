@@ -114,6 +114,8 @@ Partial Public Class ColorSchema
     ''' </summary>
     Private Sub Schema_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Schema1.CheckedChanged, Schema2.CheckedChanged, Schema3.CheckedChanged, Schema4.CheckedChanged
 
+        ' A button whose Tag the designer has not set yet (Schema1 is checked before its Tag is
+        ' assigned) is skipped, so Schema keeps the designer's 1.
         If IsNumeric(sender.tag) AndAlso CInt(prpSchema.Tag) <> CInt(sender.tag) Then
 
             prpSchema.Tag = CInt(sender.tag)
