@@ -151,5 +151,10 @@ Public Class ColorGridTests
         Part(Of Button)(g, "btnApplyBlend").PerformClick()
         Assert.Equal(New Object() {Color.Blue, Color.Red, ColorGrid.GradientDirections.YAxis}, gradient)
         Assert.Equal(New Object() {Color.Green, 100, 0.25}, blend)
+        Dim rate As TextInputbox = Part(Of TextInputbox)(g, "txtBlendRate")
+        rate.Text = "x"
+        Part(Of Button)(g, "btnApplyBlend").PerformClick()
+        Assert.Equal(New Object() {Color.Green, 100, 0.0}, blend)
+        Assert.Equal(Color.IndianRed, rate.BackColor)
     End Sub
 End Class

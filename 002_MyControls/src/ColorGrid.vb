@@ -657,7 +657,8 @@ Partial Public Class ColorGrid
     End Sub
     Private Sub btnApplyBlend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApplyBlend.Click
 
-        RaiseEvent ApplyColorBlend(Me, lBlendColor.BackColor, Convert.ToInt32(txtBlendAlpha.Value), txtBlendRate.Text)
+        txtBlendRate.ValidateData()
+        RaiseEvent ApplyColorBlend(Me, lBlendColor.BackColor, Convert.ToInt32(txtBlendAlpha.Value), BlendRate)
 
     End Sub
 
