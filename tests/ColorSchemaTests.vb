@@ -30,4 +30,20 @@ Public Class ColorSchemaTests
         Assert.Equal(2, events.Last())
         Assert.Equal(2, c.Schema)
     End Sub
+
+    <Fact>
+    Public Sub SmallGoesBackToSchema1OnlyWhenFewerSchemasHideTheChosenOne()
+        Dim c As ColorSchemaSmall = Shown(New ColorSchemaSmall With {.NumberOfSchemas = 5})
+        Part(Of RadioButton)(c, "Schema3").PerformClick()
+        Dim events As New List(Of Integer)
+        AddHandler c.CheckedChanged, Sub(s, n) events.Add(n)
+        c.NumberOfSchemas = 8
+        Assert.Equal(3, c.Schema)
+        Assert.True(Part(Of RadioButton)(c, "Schema3").Checked)
+        Assert.Empty(events)
+        c.NumberOfSchemas = 2
+        Assert.Equal(1, c.Schema)
+        Assert.True(Part(Of RadioButton)(c, "Schema1").Checked)
+        Assert.Equal({1}, events)
+    End Sub
 End Class

@@ -54,8 +54,8 @@ Public Class ColorSchemaSmall
                 Me.prpSchema.Width = (Me.m_Num * 26) - 2
                 Me.Width = (Me.m_Num * 26) - 2
                 Me.Width = (Me.m_Num * 26) - 2
-                If Me.prpSchema.Tag < value Then
-                    Me.prpSchema.Tag = 1
+                If Me.prpSchema.Tag > value Then
+                    Me.Schema1.Checked = True
                     Me.Schema_CheckedChanged(Me.Schema1, EventArgs.Empty)
                 End If
             End If
