@@ -789,7 +789,7 @@ Partial Public Class ColorGrid
 
     Private Sub btnFlip_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFlip.MouseLeave
         btnFlip.BackColor = ColorAdd(btnFlip.BackColor, Color.FromArgb(0, 20, 20, 30))
-        btnFlip.ForeColor = Color.White
+        btnFlip.ForeColor = Color.Black
         btnFlip.Refresh()
     End Sub
 
