@@ -1,3 +1,4 @@
+Imports System.ComponentModel
 Imports MyControls
 
 Public Class ColorSchemaTests
@@ -13,6 +14,7 @@ Public Class ColorSchemaTests
         Assert.Equal(3, c.Schema)
         c.Schema = 2
         Assert.True(Part(Of RadioButton)(c, "Schema2").Checked)
+        Assert.Equal({3, 2}, events)
     End Sub
 
     <Fact>
@@ -27,8 +29,23 @@ Public Class ColorSchemaTests
         Assert.Equal({4}, events)
         c.Schema = 2
         Assert.True(Part(Of RadioButton)(c, "Schema2").Checked)
-        Assert.Equal(2, events.Last())
+        Assert.Equal(Color.White, Part(Of RadioButton)(c, "Schema2").ForeColor)
+        Assert.Equal(Color.Gray, Part(Of RadioButton)(c, "Schema4").ForeColor)
+        Assert.Equal({4, 2}, events)
         Assert.Equal(2, c.Schema)
+    End Sub
+
+    <Fact>
+    Public Sub SmallKeepsWhatTheDesignerSetsBeforeLoad()
+        Dim c As New ColorSchemaSmall
+        c.NumberOfSchemas = 4
+        Assert.True(TypeDescriptor.GetProperties(c)("NumberOfSchemas").ShouldSerializeValue(c))
+        c.Schema = 3
+        Shown(c)
+        Assert.Equal(3, c.Schema)
+        Assert.True(Part(Of RadioButton)(c, "Schema3").Checked)
+        Assert.Equal(Color.White, Part(Of RadioButton)(c, "Schema3").ForeColor)
+        Assert.Equal(Color.Gray, Part(Of RadioButton)(c, "Schema1").ForeColor)
     End Sub
 
     <Fact>

@@ -95,7 +95,8 @@ Partial Public Class ColorSchema
             Return prpSchema.Tag
         End Get
         Set(ByVal Value As Integer)
-            prpSchema.Tag = Value
+            ' The button is checked first, while the Tag still holds the old schema, so the handler
+            ' skips the old button and reports only the new one.
             Select Case Value
                 Case 1
                     Schema1.Checked = True
@@ -106,6 +107,7 @@ Partial Public Class ColorSchema
                 Case 4
                     Schema4.Checked = True
             End Select
+            prpSchema.Tag = Value
         End Set
     End Property
     ''' <summary>

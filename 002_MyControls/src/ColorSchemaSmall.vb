@@ -35,7 +35,7 @@ Public Class ColorSchemaSmall
     ''' <summary>
     ''' Number of Color Schemas available (min = 1, max = 8
     ''' </summary>
-    <DefaultValue(4), _
+    <DefaultValue(1), _
     Category("Behavior"), _
     TypeConverter(GetType(Integer)), _
     Browsable(True), _
@@ -155,12 +155,13 @@ Public Class ColorSchemaSmall
         Set(ByVal Value As Integer)
 
             If Me.prpSchema.Tag <> Value And Value > 0 And Value < 9 Then
-                Me.prpSchema.Tag = Value
                 Try
-                    ' Before Load has filled m_List, this index throws. The empty Catch swallows
-                    ' it, so Tag still changes but no button is checked and no event is raised.
-                    Me.m_List.Item(Value - 1).Checked = True
-                    RaiseEvent CheckedChanged(Me, Me.prpSchema.Tag)
+                    ' The button is found by name, so this works before Load has filled m_List. It
+                    ' is checked while the Tag still holds the old schema, so the handler skips the
+                    ' old button, then stores Value, highlights the new one and raises
+                    ' CheckedChanged once.
+                    CType(Me.prpSchema.Controls("Schema" & Value), RadioButton).Checked = True
+                    Me.prpSchema.Tag = Value
                 Catch ex As Exception
 
                 End Try
@@ -188,8 +189,8 @@ Public Class ColorSchemaSmall
 
                 ' Greys every button, then whitens only the sender, so exactly one number stands
                 ' out.
-                For i As Integer = 0 To Me.m_List.Count - 1
-                    Me.m_List.Item(i).ForeColor = Color.Gray
+                For Each b As Control In Me.prpSchema.Controls
+                    b.ForeColor = Color.Gray
                 Next
                 sender.ForeColor = Color.White
                 RaiseEvent CheckedChanged(Me, iColorSchema)
