@@ -49,6 +49,15 @@ Public Class RGBColorInputTests
         Assert.True(c.isError)
         Type(red, "7")
         Assert.False(c.isError)
-        Assert.Equal({True, False}, events)
+        Dim normal As Color = red.BackColor
+        Dim green As NumericUpDown = Part(Of NumericUpDown)(c, "NumericUpDown2")
+        Type(red, "7.")
+        Type(green, "0")
+        Type(green, "0.")
+        Type(red, "7")
+        Assert.Equal(normal, red.BackColor)
+        Type(green, "0")
+        Assert.False(c.isError)
+        Assert.Equal({True, False, True, False}, events)
     End Sub
 End Class

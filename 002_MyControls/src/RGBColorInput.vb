@@ -567,6 +567,9 @@ Public Partial Class RGBColorInput
                 Case "NumericUpDown3"
                     If errFlag <> bBError Then bBError = errFlag
             End Select
+            ' A box whose own text is valid again gets its normal colour back, even while another
+            ' box keeps the combined error.
+            If Not errFlag Then sender.BackColor = BackupBackColor
 
             ' Acts only when the combined state flips, so a second bad box while already in error
             ' raises nothing and is not recolored.

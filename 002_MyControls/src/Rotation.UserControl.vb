@@ -209,6 +209,7 @@ Public Class RotationAnglesInputControl
             e.Graphics.DrawString(Me.AccessibleName, fnt, b1, rectF2, sf)
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             e.Graphics.TextContrast = 0
+            hb.Dispose() : fnt.Dispose() : b1.Dispose() : sf.Dispose()
         End Sub
     End Class
     <System.ComponentModel.Category("Appearance")> _
@@ -380,6 +381,9 @@ Public Class RotationAnglesInputControl
                         bBError = lol
                     End If
             End Select
+            ' A field whose own text is valid again gets its normal colour back, even while another
+            ' field keeps the combined error.
+            If Not lol Then sender.BackColor = BackupBackColor
 
 
             ' ErrorStatusChanged fires only when the combined state of all three fields flips, not
