@@ -27,6 +27,12 @@ Public Class TextInputboxTests
     End Sub
 
     <Fact>
+    Public Sub ShadowStopsAt100()
+        Assert.True(Box(Globals.DataTypes.Shadow, Globals.ExtendedCheck.None, "100").ValidateData())
+        Assert.False(Box(Globals.DataTypes.Shadow, Globals.ExtendedCheck.None, "150").ValidateData())
+    End Sub
+
+    <Fact>
     Public Sub AutovalidateChecksEachTextChange()
         Dim t As New TextInputbox With {.datatype = Globals.DataTypes.UnsignedInteger, .Autovalidate = True}
         Dim changes As Integer = 0
@@ -61,6 +67,7 @@ Public Class TextInputboxTests
         Assert.False(Box(Globals.DataTypes.Anything, Globals.ExtendedCheck.CheckInputFile, file & ".missing").ValidateData())
         Assert.True(Box(Globals.DataTypes.Anything, Globals.ExtendedCheck.CheckOutputFile, Path.Combine(dir, "new.txt")).ValidateData())
         Assert.False(Box(Globals.DataTypes.Anything, Globals.ExtendedCheck.CheckOutputFile, Path.Combine(missing, "new.txt")).ValidateData())
+        Assert.False(Box(Globals.DataTypes.Anything, Globals.ExtendedCheck.CheckOutputFile, "").ValidateData())
         Assert.True(Box(Globals.DataTypes.Anything, Globals.ExtendedCheck.CheckDirectory, dir).ValidateData())
         Assert.False(Box(Globals.DataTypes.Anything, Globals.ExtendedCheck.CheckDirectory, missing).ValidateData())
         Assert.False(Box(Globals.DataTypes.SignedLong, Globals.ExtendedCheck.NoZero, "0.0").ValidateData())

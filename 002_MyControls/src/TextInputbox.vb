@@ -86,8 +86,8 @@ Public Class TextInputbox
                         "^(?<!\S)\d+(?!\S)$", _
                         "^((3[0-5][0-9])|(2[0-9][0-9])|(1[0-9][0-9])|([0-9][0-9])|([0-9]))$", _
                         "^((2[5][0-5])|(2[0-4][0-9])|(1[0-9][0-9])|(1[0-9][0-9])|([0-9][0-9])|([0-9]))$", _
-                        "^((1)|(1\.0+)|(((0\.)|(\.))\d*))$", _
-                        "^((100)|(1[0-9][0-9])|([0-9][0-9])|([0-9]))$", _
+                        "^((0)|(1)|(1\.0+)|(((0\.)|(\.))\d*))$", _
+                        "^((100)|([0-9][0-9])|([0-9]))$", _
                         "^[^/?*<>|]+$", _
                         "^[^/?*<>|]+$", _
                         "^[^/?*<>|]+$", _
@@ -366,8 +366,13 @@ Public Class TextInputbox
                     If Not System.IO.File.Exists(Me.Text) Or Trim(Me.Text) = "" Then bCheckOk = False
                 Case Globals.ExtendedCheck.CheckOutputFile
                     ' Only the folder that would contain the path must exist. The path itself may
-                    ' be new, for example a file name still to be created.
-                    If Not System.IO.Directory.Exists(My.Computer.FileSystem.GetParentPath(Me.Text)) Then bCheckOk = False
+                    ' be new, for example a file name still to be created. Text that is no path at
+                    ' all, such as an empty box, fails.
+                    Try
+                        If Not System.IO.Directory.Exists(My.Computer.FileSystem.GetParentPath(Me.Text)) Then bCheckOk = False
+                    Catch ex As Exception
+                        bCheckOk = False
+                    End Try
                 Case Globals.ExtendedCheck.CheckDirectory
                     If Not System.IO.Directory.Exists(Me.Text) Then bCheckOk = False
                 Case Globals.ExtendedCheck.NoZero
