@@ -142,9 +142,9 @@ Public Class OnOffInputControl
             Return Label1.Text
         End Get
         Set(ByVal Value As String)
-            ' Option Compare Text makes this comparison case-insensitive, so a change of letter
-            ' case alone, e.g. "X:" to "x:", is ignored.
-            If Label1.Text = Value Then
+            ' A binary comparison, so a change of letter case alone, e.g. "X:" to "x:", is applied
+            ' despite Option Compare Text; Nothing still counts as "".
+            If StrComp(Label1.Text, Value, CompareMethod.Binary) = 0 Then
                 Exit Property
             End If
             If Value = "" Then

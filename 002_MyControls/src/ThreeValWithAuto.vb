@@ -763,7 +763,7 @@ Partial Public Class ThreeValWithAuto
         End RaiseEvent
     End Event
 
-    Private Sub EvaluateData(ByVal sender As Object, ByVal e As Boolean) Handles TextBox1.ErrorStatusChanged, TextBox2.ErrorStatusChanged, TextBox3.ErrorStatusChanged
+    Private Sub EvaluateData(ByVal sender As Object, ByVal e As Boolean)
         ' Does nothing until Load has finished. Boxes reporting errors during setup do not change
         ' bError or move focus.
         If Not m_initalizing And Not bIsLoading Then
