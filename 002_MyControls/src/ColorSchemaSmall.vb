@@ -161,7 +161,6 @@ Public Class ColorSchemaSmall
                     ' old button, then stores Value, highlights the new one and raises
                     ' CheckedChanged once.
                     CType(Me.prpSchema.Controls("Schema" & Value), RadioButton).Checked = True
-                    Me.prpSchema.Tag = Value
                 Catch ex As Exception
 
                 End Try
