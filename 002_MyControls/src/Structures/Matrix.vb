@@ -71,16 +71,14 @@ Namespace Structures
         ''' </summary>
         Public Overrides Function ToString() As String
             Dim ret As String = ""
-            Dim sep As String = ""
-            ret = MyBase.ToString
 
-            sep = sep & Me.m_a.X.ToString & " " & Me.m_a.Y.ToString & " " & Me.m_a.Z.ToString & " " & Me.m_a.s.ToString & ","
-            sep = sep & Me.m_b.X.ToString & " " & Me.m_b.Y.ToString & " " & Me.m_b.Z.ToString & " " & Me.m_b.s.ToString & ","
-            sep = sep & Me.m_c.X.ToString & " " & Me.m_c.Y.ToString & " " & Me.m_c.Z.ToString & " " & Me.m_c.s.ToString & ","
-            sep = sep & Me.m_d.X.ToString & " " & Me.m_d.Y.ToString & " " & Me.m_d.Z.ToString & " " & Me.m_d.s.ToString & ""
+            ret = ret & Me.m_a.X.ToString & " " & Me.m_a.Y.ToString & " " & Me.m_a.Z.ToString & " " & Me.m_a.s.ToString & ","
+            ret = ret & Me.m_b.X.ToString & " " & Me.m_b.Y.ToString & " " & Me.m_b.Z.ToString & " " & Me.m_b.s.ToString & ","
+            ret = ret & Me.m_c.X.ToString & " " & Me.m_c.Y.ToString & " " & Me.m_c.Z.ToString & " " & Me.m_c.s.ToString & ","
+            ret = ret & Me.m_d.X.ToString & " " & Me.m_d.Y.ToString & " " & Me.m_d.Z.ToString & " " & Me.m_d.s.ToString
 
 
-            Return sep
+            Return ret
         End Function
 
         ''' <summary>

@@ -32,8 +32,6 @@ Namespace Structures
         Public Sub New()
             Me.m_x = 0
             Me.m_y = 0
-            Me.m_x = 0
-            Me.m_y = 0
         End Sub
     End Class
 End Namespace

@@ -47,9 +47,6 @@ Namespace Structures
             Me.m_R = 255
             Me.m_G = 255
             Me.m_B = 255
-            Me.m_R = 255
-            Me.m_G = 255
-            Me.m_B = 255
         End Sub
 
         ''' <summary>
@@ -57,7 +54,7 @@ Namespace Structures
         ''' tab, |, tab, 255 on one row.
         ''' </summary>
         Public Overrides Function ToString() As String
-            Dim sep As String = "" & vbTab & "|" & vbTab
+            Dim sep As String = vbTab & "|" & vbTab
             Return Me.m_R.ToString & sep & Me.m_G.ToString & sep & Me.m_B.ToString
         End Function
         ''' <summary>
@@ -65,7 +62,7 @@ Namespace Structures
         ''' with the values when both are written one under the other.
         ''' </summary>
         Public Function Names() As String
-            Dim sep As String = "" & vbTab & "|" & vbTab
+            Dim sep As String = vbTab & "|" & vbTab
             Return "R" & sep & "G" & sep & "B"
         End Function
     End Class
