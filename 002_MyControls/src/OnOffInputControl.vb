@@ -111,8 +111,6 @@ Public Class OnOffInputControl
         End Get
         Set(ByVal Value As Color)
             Label1.ForeColor = Value
-            Label1.ForeColor = Value
-            Label1.ForeColor = Value
             Me.Refresh()
         End Set
     End Property
@@ -123,8 +121,6 @@ Public Class OnOffInputControl
             Return Label1.Font
         End Get
         Set(ByVal Value As Font)
-            Label1.Font = Value
-            Label1.Font = Value
             Label1.Font = Value
             Me.Refresh()
         End Set
@@ -217,12 +213,12 @@ Public Class OnOffInputControl
             OnSwitch.BackColor = System.Drawing.Color.LimeGreen
             OnSwitch.ForeColor = System.Drawing.Color.White
             OnSwitch.Font = newFont
-            OffSwitch.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer))
+            OffSwitch.BackColor = System.Drawing.Color.FromArgb(255, 50, 50, 50)
             OffSwitch.ForeColor = System.Drawing.Color.White
             OffSwitch.Font = oldFont
         Else
 
-            OnSwitch.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer), CType(CType(50, Byte), Integer))
+            OnSwitch.BackColor = System.Drawing.Color.FromArgb(255, 50, 50, 50)
             OnSwitch.ForeColor = System.Drawing.Color.White
             OnSwitch.Font = oldFont
             OffSwitch.BackColor = System.Drawing.Color.DarkRed
