@@ -10,9 +10,9 @@ Public Class RotationAnglesInputControl
     Dim BackupBackColor As Color = Color.Transparent
     Dim m_BackColor As Color = Color.Transparent
     Dim bError As Boolean = False
-    Dim bRError As Boolean = False
-    Dim bGError As Boolean = False
-    Dim bBError As Boolean = False
+    Dim bXError As Boolean = False
+    Dim bYError As Boolean = False
+    Dim bZError As Boolean = False
     Private WithEvents m_ToolTip As ToolTip
     Dim m_DrawingColor As Color = Color.White
     Private Sub RotationAnglesInputControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -179,7 +179,6 @@ Public Class RotationAnglesInputControl
             m_BackColor = value
             pRotationAnglesInput.BackColor = value
             Me.BackColor = value
-            MyBase.BackColor = value
             XLabel.BackColor = value
             YLabel.BackColor = value
             ZLabel.BackColor = value
@@ -325,8 +324,8 @@ Public Class RotationAnglesInputControl
     Private Sub EvaluateData(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown3.ValueChanged, NumericUpDown2.ValueChanged, NumericUpDown1.ValueChanged
         If Not bIsLoading Then
             Dim sInput As String
-            Dim lol As Boolean = False
-            sInput = CType(sender.Text, String)
+            Dim bBadInput As Boolean = False
+            sInput = sender.Text
             ' The backup colours are taken once, from the first input evaluated, and are later
             ' restored to whichever input clears the error.
             If BackupForeColor = Color.Transparent Then
@@ -341,16 +340,16 @@ Public Class RotationAnglesInputControl
                 sender.value = m_Minimum
             Else
                 Dim Count As Integer
-                For Count = 1 To Len(CStr(sInput))
+                For Count = 1 To Len(sInput)
                     ' Any character outside '0'..'9' marks the field bad, so a minus sign, a
                     ' decimal separator or a space is an error rather than being clamped.
                     If (Asc(Mid(sInput, Count, 1)) < 48 Or Asc(Mid(sInput, Count, 1)) > 57) Then
-                        lol = True
+                        bBadInput = True
                     End If
                 Next
             End If
 
-            If Not lol Then
+            If Not bBadInput Then
                 If sender.value < sender.Minimum Then
                     sender.value = sender.Minimum
                 Else
@@ -369,27 +368,27 @@ Public Class RotationAnglesInputControl
             Select Case sender.Name
 
                 Case "NumericUpDown1"
-                    If lol <> bRError Then
-                        bRError = lol
+                    If bBadInput <> bXError Then
+                        bXError = bBadInput
                     End If
                 Case "NumericUpDown2"
-                    If lol <> bGError Then
-                        bGError = lol
+                    If bBadInput <> bYError Then
+                        bYError = bBadInput
                     End If
                 Case "NumericUpDown3"
-                    If lol <> bBError Then
-                        bBError = lol
+                    If bBadInput <> bZError Then
+                        bZError = bBadInput
                     End If
             End Select
             ' A field whose own text is valid again gets its normal colour back, even while another
             ' field keeps the combined error.
-            If Not lol Then sender.BackColor = BackupBackColor
+            If Not bBadInput Then sender.BackColor = BackupBackColor
 
 
             ' ErrorStatusChanged fires only when the combined state of all three fields flips, not
             ' on each bad keystroke.
-            If (bRError Or bGError Or bBError) <> bError Then
-                bError = bRError Or bGError Or bBError
+            If (bXError Or bYError Or bZError) <> bError Then
+                bError = bXError Or bYError Or bZError
                 RaiseEvent ErrorStatusChanged(Me, bError)
                 If bError Then
                     ' Only the input that caused the flip is tinted and focused; the others keep
@@ -405,9 +404,9 @@ Public Class RotationAnglesInputControl
         ' Previews are redrawn from each field's Text even while loading, but never while any
         ' field is in error.
         If Not bError Then
-            XAnglePicture.Image = DrawDeg(24, NumericUpDown1.Text, Color.Transparent, [m_DrawingColor])
-            YAnglePicture.Image = DrawDeg(24, NumericUpDown2.Text, Color.Transparent, [m_DrawingColor])
-            ZAnglePicture.Image = DrawDeg(24, NumericUpDown3.Text, Color.Transparent, [m_DrawingColor])
+            XAnglePicture.Image = DrawDeg(24, NumericUpDown1.Text, Color.Transparent, m_DrawingColor)
+            YAnglePicture.Image = DrawDeg(24, NumericUpDown2.Text, Color.Transparent, m_DrawingColor)
+            ZAnglePicture.Image = DrawDeg(24, NumericUpDown3.Text, Color.Transparent, m_DrawingColor)
         End If
 
     End Sub
