@@ -305,7 +305,7 @@ Public Partial Class RGBColorInput
                 ' Reached by an Integer cast outside the enum values; returns the six digits with
                 ' no prefix.
                 Case Else
-                    tStr = "" + Microsoft.VisualBasic.Strings.Right("0" + Hex(NumericUpDown1.Value), 2) + Microsoft.VisualBasic.Strings.Right("0" + Hex(NumericUpDown2.Value), 2) + _
+                    tStr = Microsoft.VisualBasic.Strings.Right("0" + Hex(NumericUpDown1.Value), 2) + Microsoft.VisualBasic.Strings.Right("0" + Hex(NumericUpDown2.Value), 2) + _
                        Microsoft.VisualBasic.Strings.Right("0" + Hex(NumericUpDown3.Value), 2)
 
             End Select
@@ -318,24 +318,24 @@ Public Partial Class RGBColorInput
     <System.ComponentModel.Category("Format")> _
      Public ReadOnly Property ToRGBA() As Long
         Get
-            Dim toRRGBA As Long
-            Dim stuff As Integer = 255
-            If stuff > 127 Then
+            Dim rgba As Long
+            Dim alpha As Integer = 255
+            If alpha > 127 Then
                 ' Multiplying 255 by &H1000000 as Integer would overflow, so 127 is shifted up
                 ' instead and the Or with &H80000000 restores the top bit, giving a top byte of
                 ' &HFF.
-                Dim bah As Integer = (stuff - 128) * &H1000000
+                Dim alphaLowBits As Integer = (alpha - 128) * &H1000000
                 ' Red goes in the low byte, green above it and blue in bits 16 to 23; Or with the
                 ' Decimal values is done on Long, and the negative Integer top part is
                 ' sign-extended, so R=1, G=2, B=3 returns -16580095, the signed value of
                 ' &HFF030201.
-                toRRGBA = (bah) Or &H80000000 Or _
+                rgba = alphaLowBits Or &H80000000 Or _
                        (NumericUpDown1.Value) Or _
                         NumericUpDown2.Value * &H100 _
                            Or _
                            NumericUpDown3.Value * &H10000
             Else
-                toRRGBA = (stuff) * &H1000000 Or _
+                rgba = alpha * &H1000000 Or _
                       NumericUpDown1.Value Or _
                        NumericUpDown2.Value * &H100 _
                           Or
@@ -345,7 +345,7 @@ Public Partial Class RGBColorInput
                 'ensures that only first byte is above 127 (which has the sign bit),
                  'but also makes sure the AND'ing is done on numeric value rather than bit values.
             End If
-            Return toRRGBA
+            Return rgba
         End Get
     End Property
 
@@ -509,18 +509,14 @@ Public Partial Class RGBColorInput
     End Sub
 
     ''' <summary>
-    ''' Seeds the dialog with the current channels; a result of 1 is DialogResult.OK, and Cancel
-    ''' leaves the values unchanged.
+    ''' Seeds the dialog with the current channels; Cancel leaves the values unchanged.
     ''' </summary>
     Private Sub OpenColorDialog(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-        Dim q As Integer
 
         m_ColDialog.Color = Color.FromArgb(255, System.Convert.ToInt32(Me.NumericUpDown1.Value), System.Convert.ToInt32(Me.NumericUpDown2.Value), System.Convert.ToInt32(Me.NumericUpDown3.Value))
         m_ColDialog.AllowFullOpen = True
         m_ColDialog.FullOpen = True
-        q = m_ColDialog.ShowDialog()
-        If q = 1 Then
+        If m_ColDialog.ShowDialog() = DialogResult.OK Then
             ' Each assignment fires ValueChanged separately, so listeners can see up to three
             ' ValueChanged events with intermediate colors, such as the new red with the old green
             ' and blue.
