@@ -239,10 +239,10 @@ Partial Public Class ColorGrid
 
 
             ' Both handlers run on each click, in this order. ColClick selects the entry first, so
-            ' when OpenColorDialog2 opens the dialog through btnCurrCol, the dialog edits the
-            ' entry just clicked.
+            ' when OpenColorDialogOnDoubleClick opens the dialog through btnCurrCol, the dialog
+            ' edits the entry just clicked.
             AddHandler cBtn.Click, AddressOf ColClick
-            AddHandler cBtn.Click, AddressOf OpenColorDialog2
+            AddHandler cBtn.Click, AddressOf OpenColorDialogOnDoubleClick
 
             innerCol.Add(cCol)
             innerBtn.Add(cBtn)
@@ -378,7 +378,7 @@ Partial Public Class ColorGrid
         Next
 
         innerBtn(Index).FlatStyle = FlatStyle.Flat
-        innerBtn(Index).FlatAppearance.BorderColor = determineselectbordercolor(m_CurrentColor)
+        innerBtn(Index).FlatAppearance.BorderColor = DetermineSelectBorderColor(m_CurrentColor)
 
         RaiseEvent SelectedColorChanged(Me, m_CurrentColor)
 
@@ -388,7 +388,7 @@ Partial Public Class ColorGrid
     ''' Each channel above 128 maps to 0, otherwise to 255. For example, (200, 100, 129) gives (0,
     ''' 255, 0), and a channel of exactly 128 gives 255.
     ''' </summary>
-    Private Shared Function determineselectbordercolor(ByVal col As Color) As Color
+    Private Shared Function DetermineSelectBorderColor(ByVal col As Color) As Color
 
         Dim rval As Integer
         Dim gval As Integer
@@ -405,7 +405,7 @@ Partial Public Class ColorGrid
     ''' <summary>
     ''' Handlers are attached on Load. OpenColorDialog tells the callers apart by their Name.
     ''' </summary>
-    Private Sub loading(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ColorGrid_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         AddHandler btnGradientFrom.Click, AddressOf OpenColorDialog
         AddHandler btnGradientTo.Click, AddressOf OpenColorDialog
@@ -422,16 +422,16 @@ Partial Public Class ColorGrid
         m_GradientDirection = GradientDirections.XAxis
         m_ColDialog = New ColorDialog
         ' Defaults are a white blend color, a red-to-blue gradient and a silver current swatch.
-        Me.lBlendColor.BackColor = Color.FromArgb(255, CType(Byte.MaxValue, Integer), CType(Byte.MaxValue, Integer), CType(Byte.MaxValue, Integer))
-        Me.lGradientFrom.BackColor = Color.FromArgb(255, CType(Byte.MaxValue, Integer), CType(0, Integer), CType(0, Integer))
-        Me.lGradientto.BackColor = Color.FromArgb(255, CType(0, Integer), CType(0, Integer), CType(Byte.MaxValue, Integer))
+        Me.lBlendColor.BackColor = Color.FromArgb(255, Byte.MaxValue, Byte.MaxValue, Byte.MaxValue)
+        Me.lGradientFrom.BackColor = Color.FromArgb(255, Byte.MaxValue, 0, 0)
+        Me.lGradientto.BackColor = Color.FromArgb(255, 0, 0, Byte.MaxValue)
         Me.lCurrentColor.BackColor = Color.FromArgb(255, 192, 192, 192)
 
     End Sub
 
     Dim lLastClick As Long = Environment.TickCount
 
-    Private Sub OpenColorDialog2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenColorDialogOnDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ' A second click counts only if it comes more than 75 ms and less than 500 ms after the
         ' previous one. Any other gap just restarts the timer. The timer is shared by all color
         ' buttons.
@@ -446,25 +446,24 @@ Partial Public Class ColorGrid
     Private Sub OpenColorDialog(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim lastCol As Color
-        Dim res As Integer
 
-        Dim _sender As Object = sender
+        Dim swatch As Object = sender
         ' Dispatch is by control Name, so designer names must match these Case strings. lastCol
-        ' preselects the dialog, and _sender is the swatch label that shows the result.
+        ' preselects the dialog, and swatch is the label that shows the result.
         Select Case sender.name
             Case "btnGradientFrom"
                 lastCol = lGradientFrom.BackColor
-                _sender = lGradientFrom
+                swatch = lGradientFrom
             Case "btnGradientTo"
                 lastCol = lGradientto.BackColor
-                _sender = lGradientto
+                swatch = lGradientto
             Case "btnBlend"
                 lastCol = lBlendColor.BackColor
-                _sender = lBlendColor
+                swatch = lBlendColor
             Case "btnCurrCol"
                 If Not m_CurrentColorIndex = -1 Then
                     lastCol = lCurrentColor.BackColor
-                    _sender = lCurrentColor
+                    swatch = lCurrentColor
                 Else
                     Exit Sub
                 End If
@@ -475,11 +474,11 @@ Partial Public Class ColorGrid
                     Exit Sub
                 End If
                 lastCol = lCurrentColor.BackColor
-                _sender = lCurrentColor
+                swatch = lCurrentColor
             Case "btnChange"
                 If Not m_CurrentColorIndex = -1 Then
                     lastCol = lCurrentColor.BackColor
-                    _sender = lCurrentColor
+                    swatch = lCurrentColor
                 Else
                     Exit Sub
                 End If
@@ -493,10 +492,8 @@ Partial Public Class ColorGrid
         m_ColDialog.AllowFullOpen = True
         m_ColDialog.FullOpen = True
 
-        res = m_ColDialog.ShowDialog
-
-        If res = Windows.Forms.DialogResult.OK Then
-            _sender.BackColor = m_ColDialog.Color
+        If m_ColDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            swatch.BackColor = m_ColDialog.Color
         Else
             Exit Sub
         End If
