@@ -17,7 +17,7 @@ Partial Public Class ThreeValWithAuto
     Private m_ShowProp As Boolean = False
     Private m_Prop As Boolean = False
     Private m_Auto As Boolean = False
-    Private m_initalizing As Boolean = True
+    Private m_Initializing As Boolean = True
     Private m_AutoValidate As Boolean = False
     Private m_ErrorForeColor As Color = Color.White
     Private m_ErrorBackColor As Color = Color.IndianRed
@@ -557,12 +557,12 @@ Partial Public Class ThreeValWithAuto
     ''' result in the button Tag as 1 or 0, and lets the Tag choose on or off. Then it always
     ''' notifies listeners.
     ''' </summary>
-    Private Sub PropScaleSwitch(ByVal enabled As Button)
+    Private Sub PropScaleSwitch(ByVal switchButton As Button)
         m_Prop = Not m_Prop
         ' The designer stores Tag as the string "0". From here on it holds an Integer, and CInt
         ' reads either form.
-        enabled.Tag = BooleanToInt(m_Prop)
-        If CInt(enabled.Tag) = 1 Then
+        switchButton.Tag = BooleanToInt(m_Prop)
+        If CInt(switchButton.Tag) = 1 Then
             TurnPropScaleOn()
         Else
             TurnPropScaleOff()
@@ -574,10 +574,10 @@ Partial Public Class ThreeValWithAuto
     ''' Same pattern as PropScaleSwitch for auto-scaling. Example: Tag 1 → m_Auto True becomes False
     ''' → Tag 0 → TurnAutoScaleOff → ValueChanged.
     ''' </summary>
-    Private Sub AutoScaleSwitch(ByVal enabled As Button)
+    Private Sub AutoScaleSwitch(ByVal switchButton As Button)
         m_Auto = Not m_Auto
-        enabled.Tag = BooleanToInt(m_Auto)
-        If CInt(enabled.Tag) = 1 Then
+        switchButton.Tag = BooleanToInt(m_Auto)
+        If CInt(switchButton.Tag) = 1 Then
             TurnAutoScaleOn()
         Else
             TurnAutoScaleOff()
@@ -702,7 +702,7 @@ Partial Public Class ThreeValWithAuto
         AddHandler TextBox3.ErrorStatusChanged, AddressOf EvaluateData
         ' Cleared only after the error handlers are attached and before the text handlers.
         ' Together with bIsLoading, it gates EvaluateData.
-        m_initalizing = False
+        m_Initializing = False
 
         AddHandler TextBox1.TextChanged, AddressOf ValChangedEvent
         ' From here on, every text edit in any box, including the programmatic ones in the scale
@@ -766,7 +766,7 @@ Partial Public Class ThreeValWithAuto
     Private Sub EvaluateData(ByVal sender As Object, ByVal e As Boolean)
         ' Does nothing until Load has finished. Boxes reporting errors during setup do not change
         ' bError or move focus.
-        If Not m_initalizing And Not bIsLoading Then
+        If Not m_Initializing And Not bIsLoading Then
             ' The event fires only when the combined state flips. Example: X already in error,
             ' then Y goes into error — the OR stays True, so nothing is raised. Clearing both
             ' later raises False once.
@@ -786,7 +786,7 @@ Partial Public Class ThreeValWithAuto
     ''' One click handler serves both buttons and dispatches on the control Name. Under Option
     ''' Compare Text the name match ignores case.
     ''' </summary>
-    Private Sub Switch_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPropScale.Click, bAutoScale.Click
+    Private Sub Switch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPropScale.Click, bAutoScale.Click
         If Not sender Is Nothing Then
             If sender.name = "btnPropScale" Then
                 PropScaleSwitch(btnPropScale)
