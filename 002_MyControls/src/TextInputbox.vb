@@ -153,25 +153,25 @@ Public Class TextInputbox
             Catch ex As Exception
             End Try
 
-            ' Maps type numbers to the TypeCode recorded in BaseType. Numbers above 11 match no
-            ' case and leave BaseType unchanged. Changing the type does not revalidate the current
+            ' Maps the type to the TypeCode recorded in BaseType. A number past Anything matches no
+            ' case and leaves BaseType unchanged. Changing the type does not revalidate the current
             ' text.
             Select Case m_DataType
-                Case 0, 1
+                Case Globals.DataTypes.SignedLong, Globals.DataTypes.UnsignedLong
                     Me.BaseType = TypeCode.Double
-                Case 2, 3
+                Case Globals.DataTypes.SignedInteger, Globals.DataTypes.UnsignedInteger
                     Me.BaseType = TypeCode.Int64
-                Case 4
+                Case Globals.DataTypes.Rotation
                     Me.BaseType = TypeCode.Double
-                Case 5
+                Case Globals.DataTypes.ColorRGBInt
                     Me.BaseType = TypeCode.Byte
-                Case 6
+                Case Globals.DataTypes.ColorRGBDbl
                     Me.BaseType = TypeCode.Double
-                Case 7
+                Case Globals.DataTypes.Shadow
                     Me.BaseType = TypeCode.Byte
-                Case 8 To 10
+                Case Globals.DataTypes.Name To Globals.DataTypes.Directory
                     Me.BaseType = TypeCode.String
-                Case 11
+                Case Globals.DataTypes.Anything
                     Me.BaseType = TypeCode.Object
             End Select
         End Set
