@@ -28,7 +28,7 @@ Partial Public Class ColorSchema
     <Category("Appearance")> _
     Public Overloads Property BackColor() As Color
         Get
-            Return (prpSchema.BackColor)
+            Return prpSchema.BackColor
         End Get
         Set(ByVal value As Color)
             prpSchema.BackColor = value

@@ -53,7 +53,6 @@ Public Class ColorSchemaSmall
                 ' example, 4 gives 102, which is where the fourth button ends (78+24).
                 Me.prpSchema.Width = (Me.m_Num * 26) - 2
                 Me.Width = (Me.m_Num * 26) - 2
-                Me.Width = (Me.m_Num * 26) - 2
                 If Me.prpSchema.Tag > value Then
                     Me.Schema1.Checked = True
                     Me.Schema_CheckedChanged(Me.Schema1, EventArgs.Empty)
@@ -107,7 +106,6 @@ Public Class ColorSchemaSmall
 
         Me.prpSchema.Width = (Me.m_Num * 26) - 2
         Me.Width = (Me.m_Num * 26) - 2
-        Me.Width = (Me.m_Num * 26) - 2
 
         Me.m_List = New List(Of RadioButton)
         Me.m_ToolTip = New System.Windows.Forms.ToolTip
@@ -148,7 +146,7 @@ Public Class ColorSchemaSmall
     ''' The getter converts that Object to Integer implicitly.
     ''' </summary>
     <Category("Default")> _
-    Public Property [Schema]() As Integer
+    Public Property Schema() As Integer
         Get
             Return Me.prpSchema.Tag
         End Get

@@ -332,7 +332,6 @@ Public Class NumberInputbox
             If (sender.text = "") Then
                 sender.text = m_DefaultValue
             End If
-            Dim strValue As String = sender.Text
             ' With the lines below, this sets m_Error from the result even when the control is
             ' disabled, where intValidate leaves the flag untouched.
             Me.m_Error = False
