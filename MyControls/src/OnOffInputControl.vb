@@ -164,7 +164,7 @@ Public Class OnOffInputControl
 #End Region
 
 #Region " Events "
-    Private Sub OnOffInputCOntrol_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OnOffInputControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Click is handled rather than CheckedChanged, so setting Checked in code never reaches
         ' SwitchValue.
         AddHandler RadioButton1.Click, AddressOf Me.SwitchValue
