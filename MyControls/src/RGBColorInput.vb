@@ -577,9 +577,6 @@ Public Partial Class RGBColorInput
                     ' Pale red marks the box whose edit set the error, and focus returns to it.
                     sender.BackColor = Color.FromArgb(255, 255, 192, 192)
                     sender.Focus()
-                Else
-                    ' Restores the shared back color captured on the first call.
-                    sender.BackColor = BackupBackColor
                 End If
             End If
 

@@ -395,8 +395,6 @@ Public Class RotationAnglesInputControl
                     ' their current colour.
                     sender.BackColor = Color.FromArgb(255, 255, 192, 192)
                     sender.Focus()
-                Else
-                    sender.BackColor = BackupBackColor
                 End If
 
             End If
